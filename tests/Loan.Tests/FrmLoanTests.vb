@@ -8,7 +8,7 @@ Public Class FrmLoanTests
     Implements IDisposable
 
     Private ReadOnly frm As New FrmLoan()
-    ' The forms that opened beside frm while the button was pressed, each closed by the test.
+    ' The forms that opened beside frm while an action ran, each closed by the test.
     Private ReadOnly opened As New List(Of Form)
 
     Public Sub New()
@@ -46,6 +46,8 @@ Public Class FrmLoanTests
         Field("txtAmount").Text = amount
         Field("txtRate").Text = rate
         Field("txtPayment").Text = payment
+        ' Pressing the button moves the focus to it, as a click does.
+        Field("btnCalculate").Focus()
         ClosingOtherForms(Sub() CType(Field("btnCalculate"), Button).PerformClick())
     End Sub
 
@@ -97,9 +99,9 @@ Public Class FrmLoanTests
     End Sub
 
     <Theory>
-    <InlineData("txtAmount", "", "12", "2000")>
+    <InlineData("txtAmount", "ten thousand", "12", "2000")>
     <InlineData("txtRate", "10000", "twelve", "2000")>
-    <InlineData("txtPayment", "10000", "12", "")>
+    <InlineData("txtPayment", "10000", "12", "lots")>
     Public Sub RefusesAFieldThatIsNoNumber(name As String, amount As String, rate As String, payment As String)
         Calculate(amount, rate, payment)
 
