@@ -57,6 +57,7 @@ Public Class FrmLoan
         dblballance = sngAmount
 
         txtSchedule.Clear()
+        lblTotal.Text = ""
 
         ' If monthly payment is not more than interest nothing will be paid back so ...
         If dblballance > 0 AndAlso sngPayment <= (dblballance * sngRate / 100) / 12 Then

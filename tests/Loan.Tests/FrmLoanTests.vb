@@ -91,6 +91,8 @@ Public Class FrmLoanTests
 
     <Fact>
     Public Sub RefusesAPaymentNoLargerThanTheFirstMonthsInterest()
+        ' A schedule shown before is cleared, its total too.
+        Calculate("10000", "12", "2000")
         Calculate("10000", "12", "100")
 
         Assert.Equal("You'll never pay it off that way.", Message())
