@@ -13,17 +13,17 @@ Public Class FrmLoan
     ''' </summary>
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
 
-        Dim sngAmount, sngRate, sngPayment As Double
+        Dim dblAmount, dblRate, dblPayment As Double
         Dim dblballance As Double
         Dim intCount As Integer = 0
         Dim intMonths, intYears As Integer
         Dim dblTotal As Double
 
         ' The function number below tests the value of the string txtAmount.Text to see if it is a number and if so returns a Boolean value if true
-        ' The result from that function is then tested. If the test is true, accept text box value into sngAmount
+        ' The result from that function is then tested. If the test is true, accept text box value into dblAmount
         If IsNumeric(txtAmount.Text) Then
             ' The text becomes a Double by implicit conversion.
-            sngAmount = txtAmount.Text
+            dblAmount = txtAmount.Text
         Else
             MsgBox("Please enter a number for the amount.")
             txtAmount.Clear()
@@ -32,9 +32,9 @@ Public Class FrmLoan
         End If
 
         ' The function number below tests the value of the string txtRate.Text to see if it is a number and if so returns a Boolean value if true
-        ' The result from that function is then tested. If the test is true, accept text box value into sngRate
+        ' The result from that function is then tested. If the test is true, accept text box value into dblRate
         If IsNumeric(txtRate.Text) Then
-            sngRate = txtRate.Text
+            dblRate = txtRate.Text
         Else
             MsgBox("Please enter a number for the amount.")
             txtRate.Clear()
@@ -43,9 +43,9 @@ Public Class FrmLoan
         End If
 
         ' The function number below tests the value of the string txtPayment.Text to see if it is a number and if so returns a Boolean value if true
-        'The result from that function is then tested. If the test is true, accept text box value into sngPayment
+        'The result from that function is then tested. If the test is true, accept text box value into dblPayment
         If IsNumeric(txtPayment.Text) Then
-            sngPayment = txtPayment.Text
+            dblPayment = txtPayment.Text
         Else
             MsgBox("Please enter a number for the amount.")
             txtPayment.Clear()
@@ -54,13 +54,13 @@ Public Class FrmLoan
         End If
 
         ' Intialize the balance variable
-        dblballance = sngAmount
+        dblballance = dblAmount
 
         txtSchedule.Clear()
         lblTotal.Text = ""
 
         ' If monthly payment is not more than interest nothing will be paid back so ...
-        If dblballance > 0 AndAlso sngPayment <= (dblballance * sngRate / 100) / 12 Then
+        If dblballance > 0 AndAlso dblPayment <= (dblballance * dblRate / 100) / 12 Then
             ' A payment no larger than the first month's interest never shrinks the balance, so
             ' the loop would never end. For 10000 at 12%, 100 is refused.
             MsgBox("You'll never pay it off that way.")
@@ -68,7 +68,7 @@ Public Class FrmLoan
             ' While ballance larger than zero, calculate schedule
             While dblballance > 0
                 ' balance = balance + interest - payment
-                dblballance = dblballance + (dblballance * sngRate / 100) / 12 - sngPayment
+                dblballance = dblballance + (dblballance * dblRate / 100) / 12 - dblPayment
                 intCount = intCount + 1
                 If dblballance > 0 Then
                     ' For a count of 14 this shows 1 year and 2 months.
@@ -84,7 +84,7 @@ Public Class FrmLoan
             End While
 
             ' total money paid = monthly payment*number of months
-            dblTotal = sngPayment * intCount + dblballance
+            dblTotal = dblPayment * intCount + dblballance
             ' The last balance is zero or negative, so adding it takes the overpaid part of the
             ' final payment off the total. For 1000 at 0% paid at 300 a month, 4 × 300 − 200 gives
             ' 1000.
