@@ -19,7 +19,7 @@ Public Class FrmLoan
         Dim intMonths, intYears As Integer
         Dim dblTotal As Double
 
-        ' The function number below tests the value of the string txtAmount.Text to see if it is a number and if so returns a Boolean value if true
+        ' The function IsNumeric below tests the value of the string txtAmount.Text to see if it is a number and if so returns a Boolean value if true
         ' The result from that function is then tested. If the test is true, accept text box value into dblAmount
         If IsNumeric(txtAmount.Text) Then
             ' The text becomes a Double by implicit conversion.
@@ -31,7 +31,7 @@ Public Class FrmLoan
             Return
         End If
 
-        ' The function number below tests the value of the string txtRate.Text to see if it is a number and if so returns a Boolean value if true
+        ' The function IsNumeric below tests the value of the string txtRate.Text to see if it is a number and if so returns a Boolean value if true
         ' The result from that function is then tested. If the test is true, accept text box value into dblRate
         If IsNumeric(txtRate.Text) Then
             dblRate = txtRate.Text
@@ -42,7 +42,7 @@ Public Class FrmLoan
             Return
         End If
 
-        ' The function number below tests the value of the string txtPayment.Text to see if it is a number and if so returns a Boolean value if true
+        ' The function IsNumeric below tests the value of the string txtPayment.Text to see if it is a number and if so returns a Boolean value if true
         'The result from that function is then tested. If the test is true, accept text box value into dblPayment
         If IsNumeric(txtPayment.Text) Then
             dblPayment = txtPayment.Text
